@@ -77,7 +77,7 @@ Public Class frmMain
 
         ' With an empty INI, every IniLesen call below returns its default.
         If IO.File.Exists(sAppData & "\Settings.ini") = False Then
-            IO.File.Create(sAppData & "\Settings.ini")
+            IO.File.Create(sAppData & "\Settings.ini").Close()
         End If
 
         sSuffix = IniLesen(sAppData & "\Settings.ini", "General", "Suffix", "gdt", 1024)
@@ -219,6 +219,24 @@ Public Class frmMain
 
         sToken = txtToken.Text.ToString
         IniSchreiben(sAppData & "\Settings.ini", "General", "Token", txtToken.Text.ToString)
+
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the chosen modality for WriteGDT and btnOK_Click. A modality without body parts
+    ''' switches the body part list off and Übernehmen on.
+    ''' </summary>
+    Sub Enable(ByVal bWithoutBodyparts As Boolean, ByVal sModality As String)
+
+        bMod = bWithoutBodyparts
+        sMod = sModality
+
+        If bWithoutBodyparts = True Then
+            lvwBodyparts.Enabled = False
+            btnOK.Enabled = True
+        Else
+            lvwBodyparts.Enabled = True
+        End If
 
     End Sub
 
@@ -671,7 +689,7 @@ Public Class frmMain
 
             End If
 
-            arrName = sGDT.Split("\")
+            arrName = sGDT.Split("\"c, "/"c)
 
             ' The order is moved, not copied, so it leaves the source folder. File.Move throws if
             ' the view folder already has a file of that name, and nothing here catches it.
