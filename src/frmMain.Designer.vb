@@ -95,7 +95,7 @@ Partial Class frmMain
         Me.lblID.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(162, Byte))
         Me.lblID.Location = New System.Drawing.Point(12, 32)
         Me.lblID.Name = "lblID"
-        Me.lblID.Size = New System.Drawing.Size(227, 22)
+        Me.lblID.Size = New System.Drawing.Size(227, 24)
         Me.lblID.TabIndex = 1
         Me.lblID.Text = "ID:"
         '
@@ -105,7 +105,7 @@ Partial Class frmMain
         Me.lblName.Font = New System.Drawing.Font("Arial", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.lblName.Location = New System.Drawing.Point(245, 32)
         Me.lblName.Name = "lblName"
-        Me.lblName.Size = New System.Drawing.Size(541, 22)
+        Me.lblName.Size = New System.Drawing.Size(541, 24)
         Me.lblName.TabIndex = 2
         Me.lblName.Text = "Name:"
         '
