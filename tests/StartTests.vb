@@ -18,7 +18,7 @@ Public Class StartTests
                 Threading.Thread.Sleep(500)
                 Dim psiList As New ProcessStartInfo("xwininfo", "-root -tree") With {.UseShellExecute = False, .RedirectStandardOutput = True}
                 sWindows = Process.Start(psiList).StandardOutput.ReadToEnd()
-                If sWindows.Contains("Achill Version") Then Exit For
+                If sWindows.Contains("""Achill Version 1.0.0""") Then Exit For
             Next
             If prcAchill.HasExited = False Then prcAchill.Kill()
         End Using
