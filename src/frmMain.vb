@@ -224,7 +224,8 @@ Public Class frmMain
 
     ''' <summary>
     ''' Keeps the chosen modality for WriteGDT and btnOK_Click. A modality without body parts
-    ''' switches the body part list off and Übernehmen on.
+    ''' switches the body part list off and Übernehmen on; any other leaves Übernehmen on only
+    ''' while body parts are added.
     ''' </summary>
     Sub Enable(ByVal bWithoutBodyparts As Boolean, ByVal sModality As String)
 
@@ -236,6 +237,7 @@ Public Class frmMain
             btnOK.Enabled = True
         Else
             lvwBodyparts.Enabled = True
+            btnOK.Enabled = (iCount > 0)
         End If
 
     End Sub
@@ -292,7 +294,8 @@ Public Class frmMain
 
         iCount = iCount - 1
 
-        If iCount = 0 Then btnOK.Enabled = True
+        ' With no body part left, Übernehmen stays on only for a modality without body parts.
+        If iCount = 0 Then btnOK.Enabled = bMod
 
     End Sub
 

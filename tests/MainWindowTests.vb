@@ -17,6 +17,7 @@ Public Class MainWindowTests
     Public Sub DoubleClick_AddsBodypartsAndRemovesAddedOnes()
         Dim frm As frmMain = Nothing
         StartMain(frm)
+        Assert.False(frm.btnOK.Enabled)
 
         DoubleClick(frm.lvwBodyparts, "Knie")
         DoubleClick(frm.lvwBodyparts, "Hand")
@@ -27,6 +28,9 @@ Public Class MainWindowTests
         DoubleClick(frm.lvwAddBodyparts, "Hand")
         Assert.Equal({"Knie", "Knie"}, Bodyparts(frm.lvwAddBodyparts))
         Assert.Equal(2, iCount)
+        DoubleClick(frm.lvwAddBodyparts, "Knie")
+        DoubleClick(frm.lvwAddBodyparts, "Knie")
+        Assert.False(frm.btnOK.Enabled)
     End Sub
 
     <Fact>
@@ -38,6 +42,7 @@ Public Class MainWindowTests
         Assert.False(frm.lvwBodyparts.Enabled)
         frm.rdbMod3.PerformClick()
         Assert.True(frm.lvwBodyparts.Enabled)
+        Assert.False(frm.btnOK.Enabled)
         frm.rdbMod1.PerformClick()
         Assert.Empty(Answering(Sub() frm.btnOK.PerformClick()))
 
