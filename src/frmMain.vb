@@ -348,8 +348,8 @@ Public Class frmMain
         If isParis Then
 
             ' The file is first written into the source folder under a GUID name, sent with
-            ' PUT_FILE to the target path, then removed locally. If sending throws, the file stays
-            ' in the source folder, where a later search for the suffix can find it.
+            ' PUT_FILE to the target path, then removed locally, also when sending throws, so that
+            ' a later search for the suffix cannot take it for an order.
             Dim dateiname As String = NewGUID()
 
             Dim sw As New StreamWriter(sGDTSource & dateiname & ".gdt", False, System.Text.Encoding.Default)
@@ -358,14 +358,17 @@ Public Class frmMain
 
             Dim paris As PARISClient.PARISClient
 
-            paris = New PARISClient.PARISClient(New System.Net.IPEndPoint(System.Net.IPAddress.Parse(parisIP), Int32.Parse(parisPort)), 30000)
+            Try
+                paris = New PARISClient.PARISClient(New System.Net.IPEndPoint(System.Net.IPAddress.Parse(parisIP), Int32.Parse(parisPort)), 30000)
 
-            ' ### PARIS 8 Variante ###
-            paris.ExecuteCommand("PUT_FILE", sGDTTarget & dateiname & ".gdt", File.ReadAllBytes(sGDTSource & dateiname & ".gdt"))
+                ' ### PARIS 8 Variante ###
+                paris.ExecuteCommand("PUT_FILE", sGDTTarget & dateiname & ".gdt", File.ReadAllBytes(sGDTSource & dateiname & ".gdt"))
 
-            If System.IO.File.Exists(sGDTSource & dateiname & ".gdt") Then
-                System.IO.File.Delete(sGDTSource & dateiname & ".gdt")
-            End If
+            Finally
+                If System.IO.File.Exists(sGDTSource & dateiname & ".gdt") Then
+                    System.IO.File.Delete(sGDTSource & dateiname & ".gdt")
+                End If
+            End Try
         Else
             ' A new GUID per call lets one order produce several files side by side, one per body
             ' part.
@@ -410,14 +413,17 @@ Public Class frmMain
 
             Dim paris As PARISClient.PARISClient
 
-            paris = New PARISClient.PARISClient(New System.Net.IPEndPoint(System.Net.IPAddress.Parse(parisIP), Int32.Parse(parisPort)), 30000)
+            Try
+                paris = New PARISClient.PARISClient(New System.Net.IPEndPoint(System.Net.IPAddress.Parse(parisIP), Int32.Parse(parisPort)), 30000)
 
-            ' ### PARIS 8 Variante ###
-            paris.ExecuteCommand("PUT_FILE", sGDTTarget & dateiname & ".gdt", File.ReadAllBytes(sGDTSource & dateiname & ".gdt"))
+                ' ### PARIS 8 Variante ###
+                paris.ExecuteCommand("PUT_FILE", sGDTTarget & dateiname & ".gdt", File.ReadAllBytes(sGDTSource & dateiname & ".gdt"))
 
-            If System.IO.File.Exists(sGDTSource & dateiname & ".gdt") Then
-                System.IO.File.Delete(sGDTSource & dateiname & ".gdt")
-            End If
+            Finally
+                If System.IO.File.Exists(sGDTSource & dateiname & ".gdt") Then
+                    System.IO.File.Delete(sGDTSource & dateiname & ".gdt")
+                End If
+            End Try
         Else
             Dim sw As New StreamWriter(sGDTTarget & NewGUID() & ".gdt", False, System.Text.Encoding.Default)
             sw.Write(sText)

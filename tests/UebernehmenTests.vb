@@ -116,7 +116,7 @@ Public Class UebernehmenTests
         Assert.Empty(Uebernehmen("Knie"))
 
         Assert.Contains("btnOK_Click", Log())
-        Assert.True(File.Exists(sDir & "/src/order.gdt"))
+        Assert.Equal({sDir & "/src/order.gdt"}, Directory.GetFiles(sDir & "/src"))
         Assert.Empty(Results())
         Assert.False(frm.IsDisposed)
     End Sub
