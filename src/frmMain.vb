@@ -664,10 +664,12 @@ Public Class frmMain
 
         Else
 
-            ' A missing interpreter only produces a warning; the file is still moved below.
+            ' Without an interpreter no viewer can start, so the order stays in the source folder.
             If Len(sViewInterpreter) = 0 Then
 
                 MessageBox.Show("Bitte geben Sie den Pfad zum Interpreter an.", "Hinweis")
+
+                Exit Sub
 
             End If
 

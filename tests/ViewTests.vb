@@ -31,10 +31,13 @@ Public Class ViewTests
         Dim lstMessages As New List(Of String)
 
         lstMessages.AddRange(Answering(Sub() frm.btnView.PerformClick()))
+        Directory.CreateDirectory(sDir & "/view")
+        sViewPath = sDir & "\view"
+        lstMessages.AddRange(Answering(Sub() frm.btnView.PerformClick()))
         sGDTSource = ""
         lstMessages.AddRange(Answering(Sub() frm.btnView.PerformClick()))
 
-        Assert.Equal({"Bitte geben Sie einen Zielpfad an.", "Bitte geben Sie einen Quellpfad an."}, lstMessages)
+        Assert.Equal({"Bitte geben Sie einen Zielpfad an.", "Bitte geben Sie den Pfad zum Interpreter an.", "Bitte geben Sie einen Quellpfad an."}, lstMessages)
         Assert.True(File.Exists(sDir & "/src/order.gdt"))
     End Sub
 
