@@ -71,6 +71,7 @@ Public Class frmMain
             con.Close()
 
         Catch ex As Exception
+            con.Close()
             MsgBox(ex.Message)
             Exit Sub
         End Try
