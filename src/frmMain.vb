@@ -101,9 +101,9 @@ Public Class frmMain
         sSourceNet = IniLesen(sAppData & "\Settings.ini", "General", "SourceNetChar", "", 1024)
         sTargetNet = IniLesen(sAppData & "\Settings.ini", "General", "TargetNetChar", "", 1024)
         sUsernameSource = IniLesen(sAppData & "\Settings.ini", "General", "UsernameSource", "", 1024)
-        sPasswordSource = IniLesen(sAppData & "\Settings.ini", "General", "PasswordSource", "", 1024)
+        sPasswordSource = Entschluesseln(IniLesen(sAppData & "\Settings.ini", "General", "PasswordSource", "", 1024))
         sUsernameTarget = IniLesen(sAppData & "\Settings.ini", "General", "UsernameTarget", "", 1024)
-        sPasswordTarget = IniLesen(sAppData & "\Settings.ini", "General", "PasswordTarget", "", 1024)
+        sPasswordTarget = Entschluesseln(IniLesen(sAppData & "\Settings.ini", "General", "PasswordTarget", "", 1024))
 
         sViewPath = IniLesen(sAppData & "\Settings.ini", "View", "ViewPath", "", 1024)
         sViewInterpreter = IniLesen(sAppData & "\Settings.ini", "View", "Interpreter", "", 1024)

@@ -174,17 +174,18 @@ Public Class frmOptions
         IniSchreiben(sAppData & "\Settings.ini", "Paris", "IP", TextBoxIP.Text)
         IniSchreiben(sAppData & "\Settings.ini", "Paris", "Port", TextBoxPort.Text)
 
-        ' An empty password is passed as Nothing instead of the box text.
+        ' An empty password is passed as Nothing instead of the box text; any other is stored
+        ' protected, not as plain text.
         If Len(txtPasswordSource.Text.ToString) = 0 Then
             IniSchreiben(sAppData & "\Settings.ini", "General", "PasswordSource", Nothing)
         Else
-            IniSchreiben(sAppData & "\Settings.ini", "General", "PasswordSource", txtPasswordSource.Text.ToString)
+            IniSchreiben(sAppData & "\Settings.ini", "General", "PasswordSource", Verschluesseln(txtPasswordSource.Text.ToString))
         End If
 
         If Len(txtPasswordTarget.Text.ToString) = 0 Then
             IniSchreiben(sAppData & "\Settings.ini", "General", "PasswordTarget", Nothing)
         Else
-            IniSchreiben(sAppData & "\Settings.ini", "General", "PasswordTarget", txtPasswordTarget.Text.ToString)
+            IniSchreiben(sAppData & "\Settings.ini", "General", "PasswordTarget", Verschluesseln(txtPasswordTarget.Text.ToString))
         End If
         
         ' Modality

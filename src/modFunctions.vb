@@ -88,6 +88,27 @@ Module modFunctions
     End Function
 
     ''' <summary>
+    ''' Protects a password for Settings.ini with the Windows user's data protection (DPAPI).
+    ''' </summary>
+    Public Function Verschluesseln(ByVal sPassword As String) As String
+
+        Return Convert.ToBase64String(Security.Cryptography.ProtectedData.Protect(Text.Encoding.UTF8.GetBytes(sPassword), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
+    End Function
+
+    ''' <summary>
+    ''' Reads a password that Verschluesseln protected; a password still stored as plain text is
+    ''' returned as it is.
+    ''' </summary>
+    Public Function Entschluesseln(ByVal sValue As String) As String
+
+        Try
+            Return Text.Encoding.UTF8.GetString(Security.Cryptography.ProtectedData.Unprotect(Convert.FromBase64String(sValue), Nothing, Security.Cryptography.DataProtectionScope.CurrentUser))
+        Catch ex As Exception
+            Return sValue
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Appends a dated line with the type and the message to Achill.log in sAppData.
     ''' </summary>
     Public Sub EventHandler(ByVal sType As String, ByVal sMessage As String)

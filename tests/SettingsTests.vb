@@ -39,6 +39,7 @@ Public Class SettingsTests
 
         Assert.Equal(sDir & "\dst", sShown)
         Assert.Equal("CT", frm.rdbMod3.Text)
+        Assert.DoesNotContain("geheim", File.ReadAllText(sDir & "/Settings.ini"))
         Dim oRunning As Object() = {sGDTTarget, bAcc, sAccNum, bOneGDT, bTargetNet, sTargetNet, sUsernameTarget, sPasswordTarget, sViewPath, sViewInterpreter, sCommentField, isParis, parisIP, parisPort, sMod3, bMod3}
         Assert.Equal(New Object() {sDir & "\dst2", True, "ACH", True, True, "Y", "praxis", "geheim", sDir & "\view", "viewer", "6220", True, "127.0.0.1", "4711", "CT", True}, oRunning)
 
