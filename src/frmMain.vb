@@ -162,8 +162,7 @@ Public Class frmMain
 
         txtBodypart.Select()
 
-        ' Nothing as an Integer is 0, so this tests for an empty path.
-        If Len(sGDTSource) = Nothing Then
+        If Len(sGDTSource) = 0 Then
 
             Exit Sub
 
@@ -172,15 +171,11 @@ Public Class frmMain
             If sGDTTarget.EndsWith("\") = True Then sGDTTarget = TextLeft(sGDTTarget, Len(sGDTTarget) - 1)
 
             If bSourceNet = True Then
-                If MapDrive(sSourceNet & ":", sGDTSource, sUsernameSource, sPasswordSource) = False Then
-
-                End If
+                MapDrive(sSourceNet & ":", sGDTSource, sUsernameSource, sPasswordSource)
             End If
 
             If bTargetNet = True Then
-                If MapDrive(sTargetNet & ":", sGDTTarget, sUsernameTarget, sPasswordTarget) = True Then
-
-                End If
+                MapDrive(sTargetNet & ":", sGDTTarget, sUsernameTarget, sPasswordTarget)
             End If
 
             If sGDTSource.EndsWith("\") = False Then
@@ -306,7 +301,7 @@ Public Class frmMain
         Dim lvwItem As ListViewItem = Me.lvwBodyparts.FindItemWithText(Me.txtBodypart.Text.ToString)
         If lvwItem IsNot Nothing Then
             Me.lvwBodyparts.TopItem = lvwItem
-            Me.lvwBodyparts.Items(CInt(lvwItem.Index.ToString)).Selected = True
+            lvwItem.Selected = True
         End If
 
     End Sub
@@ -321,9 +316,7 @@ Public Class frmMain
         ' must therefore run before every WriteGDT, or lines from the previous body part stay in
         ' the text.
         sText = System.IO.File.ReadAllText(sGDT, System.Text.Encoding.Default)
-        Dim sReader As String() = System.IO.File.ReadAllLines(sGDT, System.Text.Encoding.Default)
-
-        Dim sLine As String() = sReader
+        Dim sLine As String() = System.IO.File.ReadAllLines(sGDT, System.Text.Encoding.Default)
 
         Do While iCount <= sLine.Length - 1
             ' Characters 4 to 7 hold the field id and the data starts at character 8. A line
@@ -501,7 +494,7 @@ Public Class frmMain
             Exit Sub
         Else
             Dim sTemp As String
-            sTemp = (System.IO.File.ReadAllText(sAppData & "\AccNum.dat"))
+            sTemp = System.IO.File.ReadAllText(sAppData & "\AccNum.dat")
 
             If IsNumeric(sTemp) = True Then
                 sAccNumDat = CLng(sTemp)
@@ -689,8 +682,7 @@ Public Class frmMain
             End If
 
             For Each File As String In My.Computer.FileSystem.GetFiles(sGDTSource, FileIO.SearchOption.SearchTopLevelOnly, "*." & sSuffix)
-                Dim strActiveItem = File
-                sGDT = strActiveItem
+                sGDT = File
                 Exit For
             Next
 

@@ -210,14 +210,14 @@ Public Class frmOptions
         ' values without reading the INI again.
         sGDTSource = txtSourcePath.Text.ToString
         sGDTTarget = txtTargetPath.Text.ToString
-        bAcc = CBool(chkAccessionNumber.Checked)
+        bAcc = chkAccessionNumber.Checked
         sAccNum = txtAccessionNumber.Text.ToString
-        bKonica = CBool(rdbKonica.Checked)
-        bDRFactory = CBool(rdbDRFactory.Checked)
-        bOneGDT = CBool(chkOneGDT.Checked)
+        bKonica = rdbKonica.Checked
+        bDRFactory = rdbDRFactory.Checked
+        bOneGDT = chkOneGDT.Checked
 
-        bSourceNet = CBool(chkSourceNet.Checked)
-        bTargetNet = CBool(chkTargetNet.Checked)
+        bSourceNet = chkSourceNet.Checked
+        bTargetNet = chkTargetNet.Checked
         sSourceNet = txtSourceNet.Text.ToString
         sTargetNet = txtTargetNet.Text.ToString
 
