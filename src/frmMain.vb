@@ -308,9 +308,9 @@ Public Class frmMain
 
     Sub ReadGDT()
 
-        Dim iCount As Integer
+        Dim iLine As Integer
 
-        iCount = 0
+        iLine = 0
 
         ' sText starts as the whole order file and the writers append their lines to it. ReadGDT
         ' must therefore run before every WriteGDT, or lines from the previous body part stay in
@@ -318,17 +318,17 @@ Public Class frmMain
         sText = System.IO.File.ReadAllText(sGDT, System.Text.Encoding.Default)
         Dim sLine As String() = System.IO.File.ReadAllLines(sGDT, System.Text.Encoding.Default)
 
-        Do While iCount <= sLine.Length - 1
+        Do While iLine <= sLine.Length - 1
             ' Characters 4 to 7 hold the field id and the data starts at character 8. A line
             ' shorter than seven characters makes Substring throw.
-            If sLine(iCount).Substring(3, 4) = "3000" Then
-                lblID.Text = "ID: " & sLine(iCount).Substring(7)
-            ElseIf sLine(iCount).Substring(3, 4) = "3102" Then
-                lblName.Text &= " " & sLine(iCount).Substring(7)
-            ElseIf sLine(iCount).Substring(3, 4) = "3101" Then
-                lblName.Text = "Name: " & sLine(iCount).Substring(7)
+            If sLine(iLine).Substring(3, 4) = "3000" Then
+                lblID.Text = "ID: " & sLine(iLine).Substring(7)
+            ElseIf sLine(iLine).Substring(3, 4) = "3102" Then
+                lblName.Text &= " " & sLine(iLine).Substring(7)
+            ElseIf sLine(iLine).Substring(3, 4) = "3101" Then
+                lblName.Text = "Name: " & sLine(iLine).Substring(7)
             End If
-            iCount += 1
+            iLine += 1
         Loop
 
     End Sub
